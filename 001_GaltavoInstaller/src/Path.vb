@@ -1,0 +1,44 @@
+Imports System
+Imports System.IO
+Imports System.Environment
+
+
+Public Class Path
+
+
+   ''' <summary>
+   ''' Runs only after the OK check; an empty selection is ignored and the previous path stays.
+   ''' </summary>
+   Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        Dim b As New FolderBrowserDialog
+        b.RootFolder = Environment.SpecialFolder.ProgramFiles
+        If b.ShowDialog() = Windows.Forms.DialogResult.OK And b.SelectedPath <> "" Then
+
+            Label3.Text = b.SelectedPath
+            Form1.PercorsoEseguibile = b.SelectedPath
+        End If
+    End Sub
+
+
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+        ' Label3 holds the default path until the user browses, so this covers installs where
+        ' Button1 was never used.
+        Form1.PercorsoEseguibile = Label3.Text
+
+        ProcessInstall.Visible = True
+        ' Must be False before the form is added to Panel1's controls.
+        ProcessInstall.TopLevel = False
+
+
+        Form1.Panel1.Controls.Add(ProcessInstall)
+        ProcessInstall.Dock = DockStyle.Fill
+        Me.Visible = False
+        Form1.Activate()
+
+    End Sub
+
+
+    Private Sub Path_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Label3.Text = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) + "\GarroTor"
+    End Sub
+End Class

@@ -1,0 +1,37 @@
+Imports System
+Imports System.Globalization
+Imports System.Resources
+
+
+Public Class PreImage
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+
+        ' Ends every running GarroTor process, since a running executable cannot be
+        ' overwritten by the install step.
+        Dim procesi2() As Process = Diagnostics.Process.GetProcesses()
+        For A = 0 To procesi2.Length - 1
+            Dim procUscite2 As Process = procesi2(A)
+            If procUscite2.ProcessName = "GarroTor" Then
+                procUscite2.Kill()
+
+            End If
+        Next
+        LicenseForm.Dock = DockStyle.Fill
+
+        ' Any culture whose display name lacks "Italiano" gets the English licence.
+        If CultureInfo.CurrentCulture.DisplayName.Contains("Italiano") Then
+            LicenseForm.RichTextBox1.Text = My.Resources.Licenza_di_GarroTor
+        Else
+            LicenseForm.RichTextBox1.Text = My.Resources.GarroTor_License
+        End If
+
+        LicenseForm.Visible = True
+        LicenseForm.TopLevel = False
+
+        Form1.Panel1.Controls.Add(LicenseForm)
+        Me.Visible = False
+        Form1.Activate()
+
+    End Sub
+End Class

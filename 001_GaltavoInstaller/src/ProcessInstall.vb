@@ -1,0 +1,54 @@
+Imports System
+Imports System.Globalization
+Imports System.Resources
+Imports System.IO.Compression
+Imports System.IO
+
+Public Class ProcessInstall
+
+    ''' <summary>
+    ''' Runs on Shown, not Load, despite its name.
+    ''' </summary>
+    Private Sub ProcessInstall_Load(sender As Object, e As EventArgs) Handles Me.Shown
+
+
+        My.Computer.FileSystem.CreateDirectory(Form1.PercorsoEseguibile)
+
+        ' WriteAllBytes replaces any existing file of the same name.
+        File.WriteAllBytes(Form1.PercorsoEseguibile + "\GarroTor.exe", My.Resources.GarroTor)
+        File.WriteAllBytes(Form1.PercorsoEseguibile + "\locals.exe", My.Resources.locals1)
+
+        ' The extractor is not awaited; Timer1 moves to the end step after 3000 ms whether or not
+        ' it has finished.
+        System.Diagnostics.Process.Start(Form1.PercorsoEseguibile + "\locals.exe", "-y")
+        Dim str As String = ""
+        If CultureInfo.CurrentCulture.DisplayName.Contains("Italiano") = True Then
+            str = "Sto installando GarroTor..."
+        Else
+            str = "Installing GarroTor..."
+        End If
+
+        Label2.Text = str
+
+        Timer1.Enabled = True
+    End Sub
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+
+        ' Disabled first so the step change happens only once.
+        Timer1.Enabled = False
+        EndInstall.Visible = True
+        EndInstall.TopLevel = False
+        EndInstall.Dock = DockStyle.Fill
+        Me.Visible = False
+        ProgressBar1.Enabled = False
+        Form1.Panel1.Controls.Add(EndInstall)
+        Form1.Activate()
+    End Sub
+
+    Public Sub UnZip(ByVal sourcezip As String, ByVal destination As String)
+
+    End Sub
+
+
+End Class

@@ -1,0 +1,46 @@
+Imports System.Net
+Imports System.Net.Sockets
+Public Class Network
+
+    Public Function getIpAddress() As String
+        Dim IpAddress As String = ""
+        Dim Host As IPHostEntry
+        Host = Dns.GetHostEntry(Dns.GetHostName)
+        For Each ip As IPAddress In Host.AddressList
+            ' The first IPv4 address listed wins; an empty string is returned when the host has
+            ' none.
+            If ip.AddressFamily.ToString() = AddressFamily.InterNetwork.ToString() Then
+                IpAddress = ip.ToString()
+                Exit For
+            End If
+        Next
+        Return IpAddress
+    End Function
+
+    Public Function getIpAddressV6() As String
+        Dim IpAddress2 As String = ""
+        Dim Host As IPHostEntry
+        Host = Dns.GetHostEntry(Dns.GetHostName)
+        For Each ip As IPAddress In Host.AddressList
+            ' Same rule for IPv6.
+            If ip.AddressFamily.ToString() = AddressFamily.InterNetworkV6.ToString() Then
+                IpAddress2 = ip.ToString()
+                Exit For
+            End If
+        Next
+        Return IpAddress2
+    End Function
+
+    Private Sub Network_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        BGNetwork.RunWorkerAsync()
+    End Sub
+
+    ''' <summary>
+    ''' Runs off the UI thread so a slow DNS lookup does not hold up the form; the labels bound to
+    ''' these settings show each value once it is assigned.
+    ''' </summary>
+    Private Sub BGNetwork_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BGNetwork.DoWork
+        My.Settings.IpAddress = getIpAddress()
+        My.Settings.InterNetworkV6 = getIpAddressV6()
+    End Sub
+End Class
