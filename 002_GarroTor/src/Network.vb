@@ -42,5 +42,6 @@ Public Class Network
     Private Sub BGNetwork_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BGNetwork.DoWork
         My.Settings.IpAddress = getIpAddress()
         My.Settings.InterNetworkV6 = getIpAddressV6()
+        My.Settings.NetworkAvailable = My.Computer.Network.IsAvailable.ToString
     End Sub
 End Class

@@ -167,7 +167,12 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
         ' Label2 is bound to this setting with OnPropertyChanged, so assigning it updates the
         ' label on each tick.
         My.Settings.NumberProcesses = CStr(Process.GetProcesses.Length - 2)
-        refreshProcessList()
+        ' Under Mono, reading the name of a process that has just ended throws; the next tick
+        ' reads the list again.
+        Try
+            refreshProcessList()
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
 
     Private Sub MenuProcesso_Opening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MenuProcesso.Opening

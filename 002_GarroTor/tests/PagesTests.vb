@@ -1,0 +1,85 @@
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports Microsoft.VisualBasic.Devices
+
+Public Class PagesTests
+
+    <Fact>
+    Public Sub TheGraphAddsThePercentageScaledToThePanelAndWarnsAbove85()
+        UiThread.Run(Sub()
+                         Dim page As CPUGraphic = My.Forms.CPUGraphic
+                         My.Settings.ProcessorUsage = "90"
+                         page.Show()
+                         Assert.True(UiThread.WaitFor(Function() page.Points.Count > 0))
+                         Dim newest As GraphicPoint = page.Points.Last()
+                         Assert.Equal(90.0, newest.Value)
+                         Assert.Equal(CInt(90 * page.PanelContainer.Height / 100), newest.Posy)
+                         Assert.True(page.LabelWarning.Visible)
+
+                         My.Settings.ProcessorUsage = "85"
+                         Assert.True(UiThread.WaitFor(Function() Not page.LabelWarning.Visible))
+                         page.Close()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheProcessListFillsFollowsAProcessAndSearches()
+        UiThread.Run(Sub()
+                         Dim page As ProcessViewer = My.Forms.ProcessViewer
+                         page.Show()
+                         Assert.True(page.ListViewPrc.Items.ContainsKey(Process.GetCurrentProcess().ProcessName))
+
+                         Dim child As Process = Process.Start("sleep", "60")
+                         Assert.True(UiThread.WaitFor(Function() page.ListViewPrc.Items.ContainsKey("sleep")))
+                         Assert.Equal(child.Id.ToString, page.ListViewPrc.Items("sleep").SubItems(4).Text)
+                         Assert.Matches("^\d+$", page.Label2.Text)
+                         child.Kill()
+                         child.WaitForExit()
+                         Assert.True(UiThread.WaitFor(Function() Not page.ListViewPrc.Items.ContainsKey("sleep")))
+
+                         page.TextBoxSearch.Text = Process.GetCurrentProcess().ProcessName
+                         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(page.TextBoxSearch, {New KeyEventArgs(Keys.Enter)})
+                         Assert.Equal(1, page.ListViewPrc.SelectedItems.Count)
+                         Assert.Equal(Process.GetCurrentProcess().ProcessName, page.ListViewPrc.SelectedItems(0).Text)
+                         page.Close()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheNetworkPageShowsTheFirstAddressOfEachFamily()
+        UiThread.Run(Sub()
+                         Dim page As Network = My.Forms.Network
+                         page.Show()
+                         Assert.True(UiThread.WaitFor(Function() page.LabelAvConnection.Text <> ""))
+                         Assert.Equal(New Microsoft.VisualBasic.Devices.Network().IsAvailable.ToString, page.LabelAvConnection.Text)
+                         Assert.Equal(AddressFamily.InterNetwork, IPAddress.Parse(page.Label2.Text).AddressFamily)
+                         If page.Label5.Text <> "" Then Assert.Equal(AddressFamily.InterNetworkV6, IPAddress.Parse(page.Label5.Text).AddressFamily)
+                         page.Close()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheSystemPageShowsTheOperatingSystemAndItsPicture()
+        UiThread.Run(Sub()
+                         Dim page As FormOS = My.Forms.FormOS
+                         page.Show()
+                         Dim info As New ComputerInfo()
+                         Assert.Equal(info.OSFullName, page.LabelOS.Text)
+                         Assert.Equal(info.OSVersion, page.LabelV.Text)
+                         Assert.Equal(info.InstalledUICulture.DisplayName, page.LabelCult.Text)
+                         Assert.NotNull(page.PictureBoxOS.Image)
+                         page.Close()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheProgramsVersion()
+        UiThread.Run(Sub()
+                         Dim page As About = My.Forms.About
+                         page.Show()
+                         Assert.Equal(GetType(About).Assembly.GetName().Version.ToString, page.Label2.Text)
+                         page.Close()
+                     End Sub)
+    End Sub
+End Class
