@@ -28,6 +28,8 @@ Public Class Form1
     End Sub
 
     Private Sub ButtonHardware_Click(sender As Object, e As EventArgs) Handles ButtonHardware.Click
+        ' The hardware values are read once, the first time the page opens.
+        If Not Panel1.Controls.Contains(HardConf) Then HardConf.BGwk1.RunWorkerAsync()
         ShowPage(HardConf)
     End Sub
 

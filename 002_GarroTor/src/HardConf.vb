@@ -117,22 +117,20 @@ Public Class HardConf
             result = Batteryobj("Chemistry")
         Next
         Dim value As String = ""
-        ' Maps the Win32_Battery Chemistry code to text. Codes outside 0 to 8 return "".
+        ' Maps the Win32_Battery Chemistry code to text. Codes outside 1 to 8 return "".
         Select Case result
-            Case 0
-                value = "Other"
             Case 1
-                value = "Unknown"
+                value = "Other"
             Case 2
-                value = "Lead Acid"
+                value = "Unknown"
             Case 3
-                value = "Nickel Cadmium"
+                value = "Lead Acid"
             Case 4
-                value = "Nickel Metal Hydride"
+                value = "Nickel Cadmium"
             Case 5
-                value = "Lithium-ion"
+                value = "Nickel Metal Hydride"
             Case 6
-                value = "Zinc air"
+                value = "Lithium-ion"
             Case 7
                 value = "Zinc air"
             Case 8
@@ -312,6 +310,8 @@ Public Class HardConf
         My.Settings.VideoCardName = GetVideoCardName()
         My.Settings.DedicatedMemory = "NA"
         My.Settings.DriverVersion = GetVideoCardDriverVersion()
+        My.Settings.HorizontalResolution = GetHorizontalResolution()
+        My.Settings.VerticalResolution = GetVerticalResolution()
     End Sub
 
 #End Region

@@ -1,3 +1,4 @@
+Imports System.IO
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Reflection
@@ -30,13 +31,21 @@ Public Class PagesTests
                          page.Show()
                          Assert.True(page.ListViewPrc.Items.ContainsKey(Process.GetCurrentProcess().ProcessName))
 
-                         Dim child As Process = Process.Start("sleep", "60")
-                         Assert.True(UiThread.WaitFor(Function() page.ListViewPrc.Items.ContainsKey("sleep")))
-                         Assert.Equal(child.Id.ToString, page.ListViewPrc.Items("sleep").SubItems(4).Text)
-                         Assert.Matches("^\d+$", page.Label2.Text)
-                         child.Kill()
-                         child.WaitForExit()
-                         Assert.True(UiThread.WaitFor(Function() Not page.ListViewPrc.Items.ContainsKey("sleep")))
+                         ' A sleep of a name of its own, so that no other process takes its row.
+                         Dim name As String = "gt" & New Random().Next(100000, 999999).ToString
+                         Dim program As String = Path.Combine(Path.GetTempPath(), name)
+                         File.Copy("/bin/sleep", program, True)
+                         Dim child As Process = Process.Start(program, "60")
+                         Try
+                             Assert.True(UiThread.WaitFor(Function() page.ListViewPrc.Items.ContainsKey(name)))
+                             Assert.Equal(child.Id.ToString, page.ListViewPrc.Items(name).SubItems(4).Text)
+                             Assert.Matches("^\d+$", page.Label2.Text)
+                         Finally
+                             child.Kill()
+                             child.WaitForExit()
+                             File.Delete(program)
+                         End Try
+                         Assert.True(UiThread.WaitFor(Function() Not page.ListViewPrc.Items.ContainsKey(name)))
 
                          page.TextBoxSearch.Text = Process.GetCurrentProcess().ProcessName
                          GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(page.TextBoxSearch, {New KeyEventArgs(Keys.Enter)})
