@@ -18,8 +18,9 @@ Public Class AutoUpdates
                 Exit Sub
 
             End Try
+            ' Under Mono the download's own steps wait in this thread's message queue.
             Do While eseguizio.IsBusy
-
+                Application.DoEvents()
             Loop
 
             Dim s(3) As String
@@ -84,8 +85,9 @@ Public Class AutoUpdates
                 Exit Sub
 
             End Try
+            ' Under Mono the download's own steps wait in this thread's message queue.
             Do While eseguizio.IsBusy
-
+                Application.DoEvents()
             Loop
 
             Dim s(3) As String

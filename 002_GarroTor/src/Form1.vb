@@ -45,6 +45,14 @@ Public Class Form1
         ShowPage(About)
     End Sub
 
+    Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        ' The silent check: the update window opens only when the site has a newer version.
+        Try
+            AutoUpdates.DownloadVersion()
+        Catch ex As Exception
+        End Try
+    End Sub
+
     Private Sub ButtonUpdates_Click(sender As Object, e As EventArgs) Handles ButtonUpdates.Click
         AutoUpdates.DownloadVersion(True)
     End Sub
