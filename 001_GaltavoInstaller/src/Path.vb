@@ -11,7 +11,8 @@ Public Class Path
    ''' </summary>
    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
         Dim b As New FolderBrowserDialog
-        b.RootFolder = Environment.SpecialFolder.ProgramFiles
+        ' Mono has no Program Files folder, and its dialog cannot open on an empty one.
+        If Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) <> "" Then b.RootFolder = Environment.SpecialFolder.ProgramFiles
         If b.ShowDialog() = Windows.Forms.DialogResult.OK And b.SelectedPath <> "" Then
 
             Label3.Text = b.SelectedPath
@@ -25,9 +26,9 @@ Public Class Path
         ' Button1 was never used.
         Form1.PercorsoEseguibile = Label3.Text
 
-        ProcessInstall.Visible = True
-        ' Must be False before the form is added to Panel1's controls.
+        ' Must be False before the form is shown and added to Panel1's controls.
         ProcessInstall.TopLevel = False
+        ProcessInstall.Visible = True
 
 
         Form1.Panel1.Controls.Add(ProcessInstall)

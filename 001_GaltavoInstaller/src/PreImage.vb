@@ -26,8 +26,9 @@ Public Class PreImage
             LicenseForm.RichTextBox1.Text = My.Resources.GarroTor_License
         End If
 
-        LicenseForm.Visible = True
+        ' TopLevel goes False before the form is shown, or Mono keeps it out of Panel1's layout.
         LicenseForm.TopLevel = False
+        LicenseForm.Visible = True
 
         Form1.Panel1.Controls.Add(LicenseForm)
         Me.Visible = False

@@ -37,8 +37,8 @@ Public Class ProcessInstall
 
         ' Disabled first so the step change happens only once.
         Timer1.Enabled = False
-        EndInstall.Visible = True
         EndInstall.TopLevel = False
+        EndInstall.Visible = True
         EndInstall.Dock = DockStyle.Fill
         Me.Visible = False
         ProgressBar1.Enabled = False
@@ -47,7 +47,7 @@ Public Class ProcessInstall
     End Sub
 
     Public Sub UnZip(ByVal sourcezip As String, ByVal destination As String)
-
+        ZipFile.ExtractToDirectory(sourcezip, destination)
     End Sub
 
 
