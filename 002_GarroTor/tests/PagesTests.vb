@@ -28,8 +28,9 @@ Public Class PagesTests
     Public Sub TheProcessListFillsFollowsAProcessAndSearches()
         UiThread.Run(Sub()
                          Dim page As ProcessViewer = My.Forms.ProcessViewer
+                         Dim own As String = Process.GetCurrentProcess().ProcessName
                          page.Show()
-                         Assert.True(page.ListViewPrc.Items.ContainsKey(Process.GetCurrentProcess().ProcessName))
+                         Assert.True(page.ListViewPrc.Items.ContainsKey(own))
 
                          ' A sleep of a name of its own, so that no other process takes its row.
                          Dim name As String = "gt" & New Random().Next(100000, 999999).ToString
@@ -47,10 +48,10 @@ Public Class PagesTests
                          End Try
                          Assert.True(UiThread.WaitFor(Function() Not page.ListViewPrc.Items.ContainsKey(name)))
 
-                         page.TextBoxSearch.Text = Process.GetCurrentProcess().ProcessName
+                         page.TextBoxSearch.Text = own
                          GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(page.TextBoxSearch, {New KeyEventArgs(Keys.Enter)})
                          Assert.Equal(1, page.ListViewPrc.SelectedItems.Count)
-                         Assert.Equal(Process.GetCurrentProcess().ProcessName, page.ListViewPrc.SelectedItems(0).Text)
+                         Assert.Equal(own, page.ListViewPrc.SelectedItems(0).Text)
                          page.Close()
                      End Sub)
     End Sub
