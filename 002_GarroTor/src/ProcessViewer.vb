@@ -154,7 +154,12 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
     End Sub
 
     Private Sub ProcessViewer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        FillProcessList()
+        ' Under Mono, reading the name of a process that has just ended throws; the first tick adds
+        ' the rows that this pass missed.
+        Try
+            FillProcessList()
+        Catch ex As InvalidOperationException
+        End Try
     End Sub
 
     Private Sub ProcessViewer_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown

@@ -57,6 +57,33 @@ Public Class PagesTests
     End Sub
 
     <Fact>
+    Public Sub TheProcessListOpensWhileProcessesEnd()
+        ' Short processes start and end while the page reads the list, so that some end between
+        ' the list and the read of their names; the page is opened ten times, as one opening may
+        ' meet none.
+        Dim running As Boolean = True
+        Dim starter As New Threading.Thread(Sub()
+                                                Do While running
+                                                    Process.Start(New ProcessStartInfo("/bin/true") With {.UseShellExecute = False}).WaitForExit()
+                                                Loop
+                                            End Sub)
+        starter.Start()
+        Try
+            For attempt As Integer = 1 To 10
+                UiThread.Run(Sub()
+                                 Dim page As ProcessViewer = My.Forms.ProcessViewer
+                                 page.Show()
+                                 Assert.True(page.Visible)
+                                 page.Close()
+                             End Sub)
+            Next
+        Finally
+            running = False
+            starter.Join()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TheNetworkPageShowsTheFirstAddressOfEachFamily()
         UiThread.Run(Sub()
                          Dim page As Network = My.Forms.Network
