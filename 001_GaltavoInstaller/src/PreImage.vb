@@ -19,8 +19,8 @@ Public Class PreImage
         Next
         LicenseForm.Dock = DockStyle.Fill
 
-        ' Any culture whose display name lacks "Italiano" gets the English licence.
-        If CultureInfo.CurrentCulture.DisplayName.Contains("Italiano") Then
+        ' Any culture whose language is not Italian gets the English licence.
+        If CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it" Then
             LicenseForm.RichTextBox1.Text = My.Resources.Licenza_di_GarroTor
         Else
             LicenseForm.RichTextBox1.Text = My.Resources.GarroTor_License

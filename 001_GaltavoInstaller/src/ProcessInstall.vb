@@ -22,7 +22,7 @@ Public Class ProcessInstall
         ' it has finished.
         System.Diagnostics.Process.Start(Form1.PercorsoEseguibile + "\locals.exe", "-y")
         Dim str As String = ""
-        If CultureInfo.CurrentCulture.DisplayName.Contains("Italiano") = True Then
+        If CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it" Then
             str = "Sto installando GarroTor..."
         Else
             str = "Installing GarroTor..."

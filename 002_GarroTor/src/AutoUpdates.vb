@@ -70,12 +70,20 @@ Public Class AutoUpdates
     Public Sub DownloadVersion(ByVal lanciato As Boolean)
         If My.Computer.Network.IsAvailable Then
             Dim eseguizio As New System.Net.WebClient
+            Dim fine As System.ComponentModel.AsyncCompletedEventArgs = Nothing
+            AddHandler eseguizio.DownloadFileCompleted, Sub(o, completato) fine = completato
 
             Try
                 eseguizio.DownloadFileAsync(New Uri("http://www.belnenor.example/storage/updates/garrotor.txt"), Application.CommonAppDataPath & "\" & "garrotor.txt")
+                ' Under Mono the download's own steps wait in this thread's message queue. A
+                ' download that fails on its way is reported as one that cannot start.
+                Do While fine Is Nothing
+                    Application.DoEvents()
+                Loop
+                If fine.Error IsNot Nothing Then Throw fine.Error
             Catch ex As Exception
                 Dim msg As String = ""
-                If Globalization.CultureInfo.CurrentCulture.DisplayName.Contains("Italiano") Then
+                If Globalization.CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it" Then
                     msg = "Non posso scaricare l'aggiornamento. Verifica la tua connessione a Internet."
                 Else
                     msg = "Cannot download the update. Please verify your Internet Connection."
@@ -85,10 +93,6 @@ Public Class AutoUpdates
                 Exit Sub
 
             End Try
-            ' Under Mono the download's own steps wait in this thread's message queue.
-            Do While eseguizio.IsBusy
-                Application.DoEvents()
-            Loop
 
             Dim s(3) As String
             Dim ccr As Integer = 0
@@ -123,7 +127,7 @@ Public Class AutoUpdates
 
                 ButtonUpdate.Enabled = False
                 Dim msg As String = ""
-                If Globalization.CultureInfo.CurrentCulture.DisplayName.Contains("Italiano") Then
+                If Globalization.CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it" Then
                     msg = "Nessuna nuova versione disponibile."
                 Else
                     msg = "No new version available."

@@ -67,7 +67,9 @@ Public Class CPUGraphic
 
                     Dim fillColor As Color = Color.FromArgb(25, Color.Blue)
 
-                    e.Graphics.FillPolygon(New SolidBrush(fillColor), New Point() {New Point(Points.Item(i - 1).Posx, PanelContainer.Height), New Point(Points.Item(i - 1).Posx, y1), New Point(Points.Item(i).Posx, y2), New Point(Points.Item(i).Posx, PanelContainer.Height)})
+                    Using fillBrush As New SolidBrush(fillColor)
+                        e.Graphics.FillPolygon(fillBrush, New Point() {New Point(Points.Item(i - 1).Posx, PanelContainer.Height), New Point(Points.Item(i - 1).Posx, y1), New Point(Points.Item(i).Posx, y2), New Point(Points.Item(i).Posx, PanelContainer.Height)})
+                    End Using
 
                     e.Graphics.DrawLine(Pens.Blue, New Point(Points.Item(i - 1).Posx, y1), New Point(Points.Item(i).Posx, y2))
                 Catch ex As Exception

@@ -90,10 +90,12 @@ Public Class HardConf
         Dim result As Integer = 0
         Dim Batteryobj As ManagementObject
         Dim wmiQuery As New SelectQuery("Win32_Battery")
-        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
-        For Each Batteryobj In searchProcedure.Get()
-            result = Batteryobj("EstimatedChargeRemaining")
-        Next
+        ' Released on each call, as the battery tab polls this without end.
+        Using searchProcedure As New ManagementObjectSearcher(wmiQuery), found As ManagementObjectCollection = searchProcedure.Get()
+            For Each Batteryobj In found
+                result = Batteryobj("EstimatedChargeRemaining")
+            Next
+        End Using
         Return result
     End Function
 
@@ -379,9 +381,9 @@ Public Class HardConf
             ' ran first, fillVideoTab would put "NA" back.
             My.Settings.DedicatedMemory = GetVideoCardMemory()
         Catch ex As Exception
-            ' Italian text is used only when the culture's display name contains "Italiano". Every
-            ' other culture gets English.
-            If (CultureInfo.CurrentCulture.DisplayName.Contains("Italiano")) Then
+            ' Italian text is used only when the culture's language is Italian. Every other
+            ' culture gets English.
+            If (CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it") Then
                 My.Settings.DedicatedMemory = "Impossibile da rilevare"
             Else
                 My.Settings.DedicatedMemory = "Unable to detect"
@@ -470,15 +472,15 @@ Public Class HardConf
             ' empty.
             Select Case soundcardinfostatus(i)
                 Case "1"
-                    info = IIf(CultureInfo.CurrentCulture.DisplayName.Contains("Italiano"), "Nessuna", "None")
+                    info = IIf(CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it", "Nessuna", "None")
                 Case "2"
-                    info = IIf(CultureInfo.CurrentCulture.DisplayName.Contains("Italiano"), "Sconosciuta", "Unknown")
+                    info = IIf(CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it", "Sconosciuta", "Unknown")
                 Case "3"
-                    info = IIf(CultureInfo.CurrentCulture.DisplayName.Contains("Italiano"), "Attiva", "Enabled")
+                    info = IIf(CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it", "Attiva", "Enabled")
                 Case "4"
-                    info = IIf(CultureInfo.CurrentCulture.DisplayName.Contains("Italiano"), "Disattiva", "Disabled")
+                    info = IIf(CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it", "Disattiva", "Disabled")
                 Case "5"
-                    info = IIf(CultureInfo.CurrentCulture.DisplayName.Contains("Italiano"), "Non applicabile", "Not applicable")
+                    info = IIf(CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it", "Non applicabile", "Not applicable")
             End Select
 
             Dim soundelem As New SoundElement

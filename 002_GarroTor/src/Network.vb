@@ -1,6 +1,7 @@
 Imports System.Net
 Imports System.Net.Sockets
 Public Class Network
+    Private ipv4, ipv6, available As String
 
     Public Function getIpAddress() As String
         Dim IpAddress As String = ""
@@ -36,12 +37,19 @@ Public Class Network
     End Sub
 
     ''' <summary>
-    ''' Runs off the UI thread so a slow DNS lookup does not hold up the form; the labels bound to
-    ''' these settings show each value once it is assigned.
+    ''' Runs off the UI thread so a slow DNS lookup does not hold up the form; the values wait in
+    ''' fields for RunWorkerCompleted, as only the UI thread may touch the labels bound to these
+    ''' settings.
     ''' </summary>
     Private Sub BGNetwork_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BGNetwork.DoWork
-        My.Settings.IpAddress = getIpAddress()
-        My.Settings.InterNetworkV6 = getIpAddressV6()
-        My.Settings.NetworkAvailable = My.Computer.Network.IsAvailable.ToString
+        ipv4 = getIpAddress()
+        ipv6 = getIpAddressV6()
+        available = My.Computer.Network.IsAvailable.ToString
+    End Sub
+
+    Private Sub BGNetwork_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BGNetwork.RunWorkerCompleted
+        My.Settings.IpAddress = ipv4
+        My.Settings.InterNetworkV6 = ipv6
+        My.Settings.NetworkAvailable = available
     End Sub
 End Class

@@ -29,12 +29,13 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
         Dim ProcessNames As New List(Of String)
         Dim SecondProcessNames As New List(Of String)
         Dim NewItems As New List(Of ListViewItem)
+        ' Processes and rows are told apart by process id, as several processes can share a name.
         For Each prc As Process In Process.GetProcesses
-            ProcessNames.Add(prc.ProcessName)
+            ProcessNames.Add(prc.Id.ToString)
         Next
         For Each item As ListViewItem In ListViewPrc.Items
             NewItems.Add(item)
-            SecondProcessNames.Add(item.Text)
+            SecondProcessNames.Add(item.SubItems(4).Text)
         Next
         Dim NumberProcesses As Integer = Process.GetProcesses.Length
 
@@ -44,25 +45,23 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
             Dim Difference As Integer = NumberProcesses - ListViewPrc.Items.Count
             If Difference > 0 Then ' if a process has been added:
                 For Each prc As Process In Process.GetProcesses
-                    If Not SecondProcessNames.Contains(prc.ProcessName) Then 'add new process to the list:
+                    If Not SecondProcessNames.Contains(prc.Id.ToString) Then 'add new process to the list:
                         Dim NewPrcItem As New ListViewItem
                         NewPrcItem.Name = prc.ProcessName
                         NewPrcItem.Text = prc.ProcessName
                         ' Example: with 102,400 bytes of nonpaged memory and 4,294,967,296 bytes
-                        ' of physical memory, this gives 102400 * 102400 / 4294967296 ≈
-                        ' 2.44140625, which is cut to the first five characters, "2.441".
-                        Dim PhysMem As Double = 102400 * (CDbl(prc.NonpagedSystemMemorySize64) / CDbl(My.Computer.Info.TotalPhysicalMemory)) ' Memory in % 
-                        Dim StrPhysMem As String = PhysMem.ToString
+                        ' of physical memory, this gives 100 * 102400 / 4294967296 ≈
+                        ' 0.00238, shown with at most three decimals, "0.002".
+                        Dim PhysMem As Double = 100 * (CDbl(prc.NonpagedSystemMemorySize64) / CDbl(My.Computer.Info.TotalPhysicalMemory)) ' Memory in % 
+                        Dim StrPhysMem As String = PhysMem.ToString("0.###")
                         If StrPhysMem.Length > 4 Then
                             StrPhysMem = StrPhysMem.Substring(0, 5)
                         End If
                         NewPrcItem.SubItems.Add(StrPhysMem) 'MEMORIA
-                        NewPrcItem.SubItems.Add(prc.PagedMemorySize64.ToString)
+                        NewPrcItem.SubItems.Add((prc.PagedMemorySize64 / 1048576).ToString) ' in MB
                         NewPrcItem.SubItems.Add("")
                         NewPrcItem.SubItems.Add(prc.Id.ToString)
-                        ' Recording the name here means a second process with the same name in
-                        ' this pass gets no row of its own.
-                        SecondProcessNames.Add(prc.ProcessName)
+                        SecondProcessNames.Add(prc.Id.ToString)
                         ListViewPrc.Items.Add(NewPrcItem) 'FINAL ACTION: ADD TO LIST.
                     End If
                 Next
@@ -70,10 +69,9 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
                 For Each prc As String In SecondProcessNames
                     If Not ProcessNames.Contains(prc) Then 'remove the closed process from the list:
                         For Each item As ListViewItem In ListViewPrc.Items
-                            If item.Text = prc Then
+                            If item.SubItems(4).Text = prc Then
                                 ' Exit For is needed because removing from ListViewPrc.Items while
-                                ' enumerating it would break the enumeration; only the first row
-                                ' with this name is removed.
+                                ' enumerating it would break the enumeration.
                                 ListViewPrc.Items.Remove(item)
                                 Exit For
                             End If
@@ -94,10 +92,10 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
                     End If
                 Next
                 If Not IsNothing(Process) Then
-                    Dim PhysMem As Double = 102400 * (CDbl(Process.NonpagedSystemMemorySize64) / CDbl(My.Computer.Info.TotalPhysicalMemory)) ' Memory in % 
-                    Dim StrPhysMem As String = PhysMem.ToString
+                    Dim PhysMem As Double = 100 * (CDbl(Process.NonpagedSystemMemorySize64) / CDbl(My.Computer.Info.TotalPhysicalMemory)) ' Memory in % 
+                    Dim StrPhysMem As String = PhysMem.ToString("0.###")
                     If StrPhysMem.Length > 5 Then
-                        StrPhysMem = PhysMem.ToString.Substring(0, 5)
+                        StrPhysMem = PhysMem.ToString("0.###").Substring(0, 5)
                     End If
                     If ListViewPrc.Items(index).SubItems(1).Text <> StrPhysMem Then
                         ListViewPrc.Items(index).SubItems(1).Text = StrPhysMem  ' RAM
@@ -134,8 +132,8 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
         Dim counter As Integer = 0
         For Each myProcess As Process In System.Diagnostics.Process.GetProcesses()
             Dim Item As New ListViewItem : Item.Text = myProcess.ProcessName : Item.Name = myProcess.ProcessName
-            Dim PhysMem As Double = 102400 * (CDbl(myProcess.NonpagedSystemMemorySize64) / CDbl(My.Computer.Info.TotalPhysicalMemory)) ' Memory in % 
-            Dim StrPhysMem As String = PhysMem.ToString
+            Dim PhysMem As Double = 100 * (CDbl(myProcess.NonpagedSystemMemorySize64) / CDbl(My.Computer.Info.TotalPhysicalMemory)) ' Memory in % 
+            Dim StrPhysMem As String = PhysMem.ToString("0.###")
             If StrPhysMem.Length > 4 Then
                 StrPhysMem = StrPhysMem.Substring(0, 5)
             End If
@@ -145,7 +143,7 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
             If strPagMem.Length > 3 Then
                 strPagMem = (myProcess.PagedMemorySize64 / 1048576).ToString.Substring(0, 3)
             End If
-            Item.SubItems.Add(CStr(PagMem)) 'Memoria PAG in MB
+            Item.SubItems.Add(strPagMem) 'Memoria PAG in MB
             Item.SubItems.Add("")
             Item.SubItems.Add(myProcess.Id.ToString)
 
@@ -190,8 +188,8 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
 
     Private Sub KillProcessToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles KillProcessToolStripMenuItem.Click
         For Each prc As Process In Process.GetProcesses
-            ' The match is by name only, so the first process with that name is the one killed.
-            If prc.ProcessName = ListViewPrc.SelectedItems(0).Text Then
+            ' The match is by the id in column 4, as several processes can share the row's name.
+            If prc.Id.ToString = ListViewPrc.SelectedItems(0).SubItems(4).Text Then
                 If MsgBox("Are you sure to kill that process? If you don't know what youre doing click Cancel.", MsgBoxStyle.OkCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Ok Then
                     ' Kill can fail, for example when access is denied or the process has already
                     ' exited, and that failure is reported instead of thrown.

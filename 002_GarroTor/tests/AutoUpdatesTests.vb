@@ -24,7 +24,7 @@ Public Class AutoUpdatesTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        server.Kill()
+        If Not server.HasExited Then server.Kill()
         server.WaitForExit()
         Directory.Delete(site, True)
     End Sub
@@ -50,6 +50,26 @@ Public Class AutoUpdatesTests
                          updates.DownloadVersion()
                          Assert.False(updates.Visible)
                          Assert.False(updates.ButtonUpdate.Enabled)
+                         updates.Dispose()
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheManualCheckSaysWhenThereIsNoNewVersionOrNoSite()
+        UiThread.Run(Sub()
+                         Publish(GetType(AutoUpdates).Assembly.GetName().Version.ToString)
+                         Dim updates As AutoUpdates = My.Forms.AutoUpdates
+                         Dim message As Func(Of String) = UiThread.AnswerMessageBox(DialogResult.OK)
+                         updates.DownloadVersion(True)
+                         Assert.Equal("No new version available.", message())
+
+                         ' With the site down, the check says so, and not what the last list said.
+                         server.Kill()
+                         server.WaitForExit()
+                         message = UiThread.AnswerMessageBox(DialogResult.OK)
+                         updates.DownloadVersion(True)
+                         Assert.Equal("Cannot download the update. Please verify your Internet Connection.", message())
+                         Assert.False(updates.Visible)
                          updates.Dispose()
                      End Sub)
     End Sub

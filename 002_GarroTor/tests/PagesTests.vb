@@ -32,21 +32,35 @@ Public Class PagesTests
                          page.Show()
                          Assert.True(page.ListViewPrc.Items.ContainsKey(own))
 
-                         ' A sleep of a name of its own, so that no other process takes its row.
+                         ' Two sleeps of a name of their own, so that no other process takes their rows.
                          Dim name As String = "gt" & New Random().Next(100000, 999999).ToString
                          Dim program As String = Path.Combine(Path.GetTempPath(), name)
                          File.Copy("/bin/sleep", program, True)
-                         Dim child As Process = Process.Start(program, "60")
+                         Dim first As Process = Process.Start(program, "60")
+                         Dim second As Process = Process.Start(program, "60")
+                         Dim RowOf As Func(Of Process, ListViewItem) = Function(child) page.ListViewPrc.Items.Cast(Of ListViewItem).FirstOrDefault(Function(row) row.SubItems(4).Text = child.Id.ToString)
                          Try
-                             Assert.True(UiThread.WaitFor(Function() page.ListViewPrc.Items.ContainsKey(name)))
-                             Assert.Equal(child.Id.ToString, page.ListViewPrc.Items(name).SubItems(4).Text)
+                             Assert.True(UiThread.WaitFor(Function() RowOf(first) IsNot Nothing AndAlso RowOf(second) IsNot Nothing))
+                             Assert.Equal(name, RowOf(second).Text)
                              Assert.Matches("^\d+$", page.Label2.Text)
+
+                             ' Kill, confirmed, ends the selected row's process and its row alone.
+                             RowOf(second).Selected = True
+                             Dim question As Func(Of String) = UiThread.AnswerMessageBox(DialogResult.OK)
+                             page.KillProcessToolStripMenuItem.PerformClick()
+                             Assert.StartsWith("Are you sure", question())
+                             Assert.True(second.WaitForExit(5000))
+                             Assert.False(first.HasExited)
+                             Assert.True(UiThread.WaitFor(Function() RowOf(second) Is Nothing))
+                             Assert.NotNull(RowOf(first))
                          Finally
-                             child.Kill()
-                             child.WaitForExit()
+                             For Each child As Process In {first, second}
+                                 If Not child.HasExited Then child.Kill()
+                                 child.WaitForExit()
+                             Next
                              File.Delete(program)
                          End Try
-                         Assert.True(UiThread.WaitFor(Function() Not page.ListViewPrc.Items.ContainsKey(name)))
+                         Assert.True(UiThread.WaitFor(Function() RowOf(first) Is Nothing))
 
                          page.TextBoxSearch.Text = own
                          GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(page.TextBoxSearch, {New KeyEventArgs(Keys.Enter)})
@@ -86,13 +100,19 @@ Public Class PagesTests
     <Fact>
     Public Sub TheNetworkPageShowsTheFirstAddressOfEachFamily()
         UiThread.Run(Sub()
-                         Dim page As Network = My.Forms.Network
-                         page.Show()
-                         Assert.True(UiThread.WaitFor(Function() page.LabelAvConnection.Text <> ""))
-                         Assert.Equal(New Microsoft.VisualBasic.Devices.Network().IsAvailable.ToString, page.LabelAvConnection.Text)
-                         Assert.Equal(AddressFamily.InterNetwork, IPAddress.Parse(page.Label2.Text).AddressFamily)
-                         If page.Label5.Text <> "" Then Assert.Equal(AddressFamily.InterNetworkV6, IPAddress.Parse(page.Label5.Text).AddressFamily)
-                         page.Close()
+                         ' As under a debugger, a label touched from another thread throws.
+                         Control.CheckForIllegalCrossThreadCalls = True
+                         Try
+                             Dim page As Network = My.Forms.Network
+                             page.Show()
+                             Assert.True(UiThread.WaitFor(Function() page.LabelAvConnection.Text <> ""))
+                             Assert.Equal(New Microsoft.VisualBasic.Devices.Network().IsAvailable.ToString, page.LabelAvConnection.Text)
+                             Assert.Equal(AddressFamily.InterNetwork, IPAddress.Parse(page.Label2.Text).AddressFamily)
+                             If page.Label5.Text <> "" Then Assert.Equal(AddressFamily.InterNetworkV6, IPAddress.Parse(page.Label5.Text).AddressFamily)
+                             page.Close()
+                         Finally
+                             Control.CheckForIllegalCrossThreadCalls = False
+                         End Try
                      End Sub)
     End Sub
 

@@ -44,6 +44,25 @@ Public Module UiThread
     End Sub
 
     ''' <summary>
+    ''' Answers the next message box that the forms' thread shows, as a user would; the function
+    ''' returned gives its text once it is answered.
+    ''' </summary>
+    Public Function AnswerMessageBox(ByVal answer As DialogResult) As Func(Of String)
+        Dim text As String = Nothing
+        Dim watch As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler watch.Tick, Sub()
+                                   Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                                   If box Is Nothing Then Return
+                                   watch.Dispose()
+                                   ' Mono's message box keeps its text in this field.
+                                   text = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
+                                   box.DialogResult = answer
+                               End Sub
+        watch.Start()
+        Return Function() text
+    End Function
+
+    ''' <summary>
     ''' Pumps messages until condition holds or the seconds pass, and returns condition.
     ''' </summary>
     Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean

@@ -39,10 +39,21 @@ Namespace System.Management
 
     Public Class ManagementObjectCollection
         Inherits List(Of ManagementObject)
+        Implements IDisposable
+
+        ' Holds no handle of its own to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
     End Class
 
     Public Class ManagementObjectSearcher
+        Implements IDisposable
+
         Private ReadOnly query As SelectQuery
+
+        ' Holds no handle of its own to release.
+        Public Sub Dispose() Implements IDisposable.Dispose
+        End Sub
 
         Public Sub New(ByVal query As SelectQuery)
             Me.query = query
