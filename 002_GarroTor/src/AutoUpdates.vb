@@ -1,4 +1,3 @@
-Imports System.Net.WebClient
 Imports System.Net
 Imports System.IO
 Public Class AutoUpdates
@@ -9,45 +8,41 @@ Public Class AutoUpdates
 
     Public Sub DownloadVersion()
         If My.Computer.Network.IsAvailable Then
-            Dim eseguizio As New System.Net.WebClient
+            Dim downloader As New System.Net.WebClient
 
             Try
-                eseguizio.DownloadFileAsync(New Uri("http://www.belnenor.example/storage/updates/garrotor.txt"), Application.CommonAppDataPath & "\" & "garrotor.txt")
+                downloader.DownloadFileAsync(New Uri("http://www.belnenor.example/storage/updates/garrotor.txt"), Application.CommonAppDataPath & "\" & "garrotor.txt")
             Catch ex As Exception
 
                 Exit Sub
 
             End Try
             ' Under Mono the download's own steps wait in this thread's message queue.
-            Do While eseguizio.IsBusy
+            Do While downloader.IsBusy
                 Application.DoEvents()
             Loop
 
-            Dim s(3) As String
-            Dim ccr As Integer = 0
-            Dim scaricato As String
-            Dim Testo As String
+            Dim lines(3) As String
+            Dim lineCount As Integer = 0
             Dim sr As StreamReader
             sr = New StreamReader(Application.CommonAppDataPath & "\" & "garrotor.txt")
-            scaricato = ""
-            Testo = ""
 
-            Do While sr.Peek <> -1 AndAlso ccr < s.Length
+            Do While sr.Peek <> -1 AndAlso lineCount < lines.Length
 
-                s(ccr) = sr.ReadLine
-                ccr += 1
+                lines(lineCount) = sr.ReadLine
+                lineCount += 1
             Loop
             sr.Close()
 
-            Dim omicillo As New Version(s(1))
-            Dim tringilo As String = omicillo.Major.ToString & "." & omicillo.Minor.ToString
-            LongVersion = omicillo
-            If My.Application.Info.Version < omicillo Then
-                UrlDownload = "http://www.belnenor.example/storage/updates/GarroTor/GarroTor_" & tringilo & ".exe"
+            Dim webVersion As New Version(lines(1))
+            Dim shortVersion As String = webVersion.Major.ToString & "." & webVersion.Minor.ToString
+            LongVersion = webVersion
+            If My.Application.Info.Version < webVersion Then
+                UrlDownload = "http://www.belnenor.example/storage/updates/GarroTor/GarroTor_" & shortVersion & ".exe"
 
-                Me.LabelwebVersion.Text = tringilo
-                relNotesPath = "http://www.belnenor.example/storage/updates/relNote/GarroTor_" & tringilo & ".html"
-                versioneInternet = tringilo
+                Me.LabelwebVersion.Text = shortVersion
+                relNotesPath = "http://www.belnenor.example/storage/updates/relNote/GarroTor_" & shortVersion & ".html"
+                versioneInternet = shortVersion
 
 
                 WebUpdate.Navigate(New Uri(relNotesPath))
@@ -69,12 +64,12 @@ Public Class AutoUpdates
     End Sub
     Public Sub DownloadVersion(ByVal lanciato As Boolean)
         If My.Computer.Network.IsAvailable Then
-            Dim eseguizio As New System.Net.WebClient
+            Dim downloader As New System.Net.WebClient
             Dim fine As System.ComponentModel.AsyncCompletedEventArgs = Nothing
-            AddHandler eseguizio.DownloadFileCompleted, Sub(o, completato) fine = completato
+            AddHandler downloader.DownloadFileCompleted, Sub(o, completato) fine = completato
 
             Try
-                eseguizio.DownloadFileAsync(New Uri("http://www.belnenor.example/storage/updates/garrotor.txt"), Application.CommonAppDataPath & "\" & "garrotor.txt")
+                downloader.DownloadFileAsync(New Uri("http://www.belnenor.example/storage/updates/garrotor.txt"), Application.CommonAppDataPath & "\" & "garrotor.txt")
                 ' Under Mono the download's own steps wait in this thread's message queue. A
                 ' download that fails on its way is reported as one that cannot start.
                 Do While fine Is Nothing
@@ -94,30 +89,26 @@ Public Class AutoUpdates
 
             End Try
 
-            Dim s(3) As String
-            Dim ccr As Integer = 0
-            Dim scaricato As String
-            Dim Testo As String
+            Dim lines(3) As String
+            Dim lineCount As Integer = 0
             Dim sr As StreamReader
             sr = New StreamReader(Application.CommonAppDataPath & "\" & "garrotor.txt")
-            scaricato = ""
-            Testo = ""
 
-            Do While sr.Peek <> -1 AndAlso ccr < s.Length
+            Do While sr.Peek <> -1 AndAlso lineCount < lines.Length
 
-                s(ccr) = sr.ReadLine
-                ccr += 1
+                lines(lineCount) = sr.ReadLine
+                lineCount += 1
             Loop
             sr.Close()
 
-            Dim omicillo As New Version(s(1))
-            Dim tringilo As String = omicillo.Major.ToString & "." & omicillo.Minor.ToString
-            LongVersion = omicillo
-            If My.Application.Info.Version < omicillo Then
-                UrlDownload = "http://www.belnenor.example/storage/updates/GarroTor/GarroTor_" & tringilo & ".exe"
+            Dim webVersion As New Version(lines(1))
+            Dim shortVersion As String = webVersion.Major.ToString & "." & webVersion.Minor.ToString
+            LongVersion = webVersion
+            If My.Application.Info.Version < webVersion Then
+                UrlDownload = "http://www.belnenor.example/storage/updates/GarroTor/GarroTor_" & shortVersion & ".exe"
                 Kill(Application.CommonAppDataPath & "\" & "garrotor.txt")
-                Me.LabelwebVersion.Text = tringilo
-                relNotesPath = "http://www.belnenor.example/storage/updates/relNote/GarroTor_" & tringilo & ".html"
+                Me.LabelwebVersion.Text = shortVersion
+                relNotesPath = "http://www.belnenor.example/storage/updates/relNote/GarroTor_" & shortVersion & ".html"
                 My.Settings.GaltavoVersion = My.Application.Info.Version.ToString
                 ButtonUpdate.Enabled = True
 
@@ -166,12 +157,12 @@ Public Class AutoUpdates
 
                 End If
                 RegPerc = ""
-                Dim colui() As String = DirectCast(Registro.GetValue(Nothing), String).Split("\"c)
+                Dim commandParts() As String = DirectCast(Registro.GetValue(Nothing), String).Split("\"c)
 
-                For Each s As String In colui
+                For Each s As String In commandParts
                     If s.Contains(".exe") Then
-                        Dim cosetta() As String = s.Split("."c)
-                        RegPerc = cosetta(0) & ".exe"
+                        Dim fileNameParts() As String = s.Split("."c)
+                        RegPerc = fileNameParts(0) & ".exe"
                     End If
 
                 Next
