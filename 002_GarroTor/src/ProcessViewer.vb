@@ -26,16 +26,14 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
     End Sub
     'This function is used to automatically refresh the list.
     Public Sub refreshProcessList()
-        Dim ProcessNames As New List(Of String)
-        Dim SecondProcessNames As New List(Of String)
-        Dim NewItems As New List(Of ListViewItem)
+        Dim ProcessIds As New List(Of String)
+        Dim RowIds As New List(Of String)
         ' Processes and rows are told apart by process id, as several processes can share a name.
         For Each prc As Process In Process.GetProcesses
-            ProcessNames.Add(prc.Id.ToString)
+            ProcessIds.Add(prc.Id.ToString)
         Next
         For Each item As ListViewItem In ListViewPrc.Items
-            NewItems.Add(item)
-            SecondProcessNames.Add(item.SubItems(4).Text)
+            RowIds.Add(item.SubItems(4).Text)
         Next
         Dim NumberProcesses As Integer = Process.GetProcesses.Length
 
@@ -45,7 +43,7 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
             Dim Difference As Integer = NumberProcesses - ListViewPrc.Items.Count
             If Difference > 0 Then ' if a process has been added:
                 For Each prc As Process In Process.GetProcesses
-                    If Not SecondProcessNames.Contains(prc.Id.ToString) Then 'add new process to the list:
+                    If Not RowIds.Contains(prc.Id.ToString) Then 'add new process to the list:
                         Dim NewPrcItem As New ListViewItem
                         NewPrcItem.Name = prc.ProcessName
                         NewPrcItem.Text = prc.ProcessName
@@ -61,15 +59,15 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
                         NewPrcItem.SubItems.Add((prc.PagedMemorySize64 / 1048576).ToString) ' in MB
                         NewPrcItem.SubItems.Add("")
                         NewPrcItem.SubItems.Add(prc.Id.ToString)
-                        SecondProcessNames.Add(prc.Id.ToString)
+                        RowIds.Add(prc.Id.ToString)
                         ListViewPrc.Items.Add(NewPrcItem) 'FINAL ACTION: ADD TO LIST.
                     End If
                 Next
             ElseIf Difference < 0 Then ' if a process has been closed:
-                For Each prc As String In SecondProcessNames
-                    If Not ProcessNames.Contains(prc) Then 'remove the closed process from the list:
+                For Each id As String In RowIds
+                    If Not ProcessIds.Contains(id) Then 'remove the closed process from the list:
                         For Each item As ListViewItem In ListViewPrc.Items
-                            If item.SubItems(4).Text = prc Then
+                            If item.SubItems(4).Text = id Then
                                 ' Exit For is needed because removing from ListViewPrc.Items while
                                 ' enumerating it would break the enumeration.
                                 ListViewPrc.Items.Remove(item)
@@ -82,26 +80,26 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
         Else
 
             For index As Integer = 0 To ListViewPrc.Items.Count - 1
-                Dim Process As Process = Nothing
+                Dim rowProcess As Process = Nothing
                 For Each prc As Process In Process.GetProcesses
                     ' A row is matched on both name and the id in column 4; a row with no matching
                     ' process is left unchanged.
                     If prc.ProcessName = ListViewPrc.Items(index).Text And prc.Id.ToString = ListViewPrc.Items(index).SubItems(4).Text Then
-                        Process = prc
+                        rowProcess = prc
                         Exit For
                     End If
                 Next
-                If Not IsNothing(Process) Then
-                    Dim PhysMem As Double = 100 * (CDbl(Process.NonpagedSystemMemorySize64) / CDbl(My.Computer.Info.TotalPhysicalMemory)) ' Memory in % 
+                If Not IsNothing(rowProcess) Then
+                    Dim PhysMem As Double = 100 * (CDbl(rowProcess.NonpagedSystemMemorySize64) / CDbl(My.Computer.Info.TotalPhysicalMemory)) ' Memory in % 
                     Dim StrPhysMem As String = PhysMem.ToString("0.###")
                     If StrPhysMem.Length > 5 Then
-                        StrPhysMem = PhysMem.ToString("0.###").Substring(0, 5)
+                        StrPhysMem = StrPhysMem.Substring(0, 5)
                     End If
                     If ListViewPrc.Items(index).SubItems(1).Text <> StrPhysMem Then
                         ListViewPrc.Items(index).SubItems(1).Text = StrPhysMem  ' RAM
                     End If
                     ' Example: 52,428,800 bytes / 1,048,576 = 50 MB.
-                    Dim PagMem As Double = Process.PagedMemorySize64 / 1048576 ' Memory in MBYTE
+                    Dim PagMem As Double = rowProcess.PagedMemorySize64 / 1048576 ' Memory in MBYTE
                     Dim strPagMem As String = PagMem.ToString
                     If strPagMem.Length > 4 Then
 
@@ -114,12 +112,12 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
 
                     ' Rows added during refresh start with an empty title, so the title column is
                     ' only filled on a later tick when the counts match.
-                    If ListViewPrc.Items(index).SubItems(3).Text <> Process.MainWindowTitle Then
-                        ListViewPrc.Items(index).SubItems(3).Text = Process.MainWindowTitle
+                    If ListViewPrc.Items(index).SubItems(3).Text <> rowProcess.MainWindowTitle Then
+                        ListViewPrc.Items(index).SubItems(3).Text = rowProcess.MainWindowTitle
                     End If
-                    If ListViewPrc.Items(index).SubItems(4).Text <> Process.Id.ToString Then
+                    If ListViewPrc.Items(index).SubItems(4).Text <> rowProcess.Id.ToString Then
                         ' ID
-                        ListViewPrc.Items(index).SubItems(4).Text = Process.Id.ToString
+                        ListViewPrc.Items(index).SubItems(4).Text = rowProcess.Id.ToString
                     End If
                 End If
             Next
@@ -128,8 +126,6 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
     End Sub
 
     Public Sub FillProcessList()
-        Dim Processes As New List(Of System.Diagnostics.Process)
-        Dim counter As Integer = 0
         For Each myProcess As Process In System.Diagnostics.Process.GetProcesses()
             Dim Item As New ListViewItem : Item.Text = myProcess.ProcessName : Item.Name = myProcess.ProcessName
             Dim PhysMem As Double = 100 * (CDbl(myProcess.NonpagedSystemMemorySize64) / CDbl(My.Computer.Info.TotalPhysicalMemory)) ' Memory in % 
@@ -141,7 +137,7 @@ Shared Function SetForegroundWindow(ByVal hWnd As Integer) As Integer
             Dim PagMem As Double = myProcess.PagedMemorySize64 / 1048576 ' Memory in MBYTE
             Dim strPagMem As String = PagMem.ToString
             If strPagMem.Length > 3 Then
-                strPagMem = (myProcess.PagedMemorySize64 / 1048576).ToString.Substring(0, 3)
+                strPagMem = strPagMem.Substring(0, 3)
             End If
             Item.SubItems.Add(strPagMem) 'Memoria PAG in MB
             Item.SubItems.Add("")
