@@ -10,13 +10,13 @@ Public Class Path
    ''' Runs only after the OK check; an empty selection is ignored and the previous path stays.
    ''' </summary>
    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
-        Dim b As New FolderBrowserDialog
+        Dim folderDialog As New FolderBrowserDialog
         ' Mono has no Program Files folder, and its dialog cannot open on an empty one.
-        If Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) <> "" Then b.RootFolder = Environment.SpecialFolder.ProgramFiles
-        If b.ShowDialog() = Windows.Forms.DialogResult.OK And b.SelectedPath <> "" Then
+        If Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) <> "" Then folderDialog.RootFolder = Environment.SpecialFolder.ProgramFiles
+        If folderDialog.ShowDialog() = Windows.Forms.DialogResult.OK And folderDialog.SelectedPath <> "" Then
 
-            Label3.Text = b.SelectedPath
-            Form1.PercorsoEseguibile = b.SelectedPath
+            Label3.Text = folderDialog.SelectedPath
+            Form1.PercorsoEseguibile = folderDialog.SelectedPath
         End If
     End Sub
 

@@ -9,11 +9,11 @@ Public Class PreImage
 
         ' Ends every running GarroTor process, since a running executable cannot be
         ' overwritten by the install step.
-        Dim procesi2() As Process = Diagnostics.Process.GetProcesses()
-        For A = 0 To procesi2.Length - 1
-            Dim procUscite2 As Process = procesi2(A)
-            If procUscite2.ProcessName = "GarroTor" Then
-                procUscite2.Kill()
+        Dim processes() As Process = Diagnostics.Process.GetProcesses()
+        For A = 0 To processes.Length - 1
+            Dim proc As Process = processes(A)
+            If proc.ProcessName = "GarroTor" Then
+                proc.Kill()
 
             End If
         Next

@@ -6,10 +6,7 @@ Imports System.IO
 
 Public Class ProcessInstall
 
-    ''' <summary>
-    ''' Runs on Shown, not Load, despite its name.
-    ''' </summary>
-    Private Sub ProcessInstall_Load(sender As Object, e As EventArgs) Handles Me.Shown
+    Private Sub ProcessInstall_Shown(sender As Object, e As EventArgs) Handles Me.Shown
 
 
         My.Computer.FileSystem.CreateDirectory(Form1.PercorsoEseguibile)
@@ -21,14 +18,11 @@ Public Class ProcessInstall
         ' The extractor is not awaited; Timer1 moves to the end step after 3000 ms whether or not
         ' it has finished.
         System.Diagnostics.Process.Start(Form1.PercorsoEseguibile + "\locals.exe", "-y")
-        Dim str As String = ""
         If CultureInfo.CurrentCulture.TwoLetterISOLanguageName = "it" Then
-            str = "Sto installando GarroTor..."
+            Label2.Text = "Sto installando GarroTor..."
         Else
-            str = "Installing GarroTor..."
+            Label2.Text = "Installing GarroTor..."
         End If
-
-        Label2.Text = str
 
         Timer1.Enabled = True
     End Sub
