@@ -10,7 +10,7 @@ Public Class Network
         For Each ip As IPAddress In Host.AddressList
             ' The first IPv4 address listed wins; an empty string is returned when the host has
             ' none.
-            If ip.AddressFamily.ToString() = AddressFamily.InterNetwork.ToString() Then
+            If ip.AddressFamily = AddressFamily.InterNetwork Then
                 IpAddress = ip.ToString()
                 Exit For
             End If
@@ -19,17 +19,17 @@ Public Class Network
     End Function
 
     Public Function getIpAddressV6() As String
-        Dim IpAddress2 As String = ""
+        Dim IpAddress As String = ""
         Dim Host As IPHostEntry
         Host = Dns.GetHostEntry(Dns.GetHostName)
         For Each ip As IPAddress In Host.AddressList
             ' Same rule for IPv6.
-            If ip.AddressFamily.ToString() = AddressFamily.InterNetworkV6.ToString() Then
-                IpAddress2 = ip.ToString()
+            If ip.AddressFamily = AddressFamily.InterNetworkV6 Then
+                IpAddress = ip.ToString()
                 Exit For
             End If
         Next
-        Return IpAddress2
+        Return IpAddress
     End Function
 
     Private Sub Network_Load(sender As Object, e As EventArgs) Handles MyBase.Load
