@@ -145,8 +145,8 @@ Public Class HardConf
     Public Function GetOSPartition() As String
         Dim disk As String = ""
         Dim os As ManagementObject
-        Dim osProc As New SelectQuery("Win32_BootConfiguration")
-        Dim searchProcedure As New ManagementObjectSearcher(osProc)
+        Dim wmiQuery As New SelectQuery("Win32_BootConfiguration")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each os In searchProcedure.Get()
             disk = os("Description")
         Next
@@ -155,33 +155,33 @@ Public Class HardConf
 
     Public Function GetBIOSVersion() As String
         Dim result As String = ""
-        Dim os As ManagementObject
-        Dim osProc As New SelectQuery("Win32_BIOS")
-        Dim searchProcedure As New ManagementObjectSearcher(osProc)
-        For Each os In searchProcedure.Get()
-            result = os("Version")
+        Dim bios As ManagementObject
+        Dim wmiQuery As New SelectQuery("Win32_BIOS")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
+        For Each bios In searchProcedure.Get()
+            result = bios("Version")
         Next
         Return result
     End Function
 
     Public Function GetBIOSManifacturer() As String
         Dim result As String = ""
-        Dim os As ManagementObject
-        Dim osProc As New SelectQuery("Win32_BIOS")
-        Dim searchProcedure As New ManagementObjectSearcher(osProc)
-        For Each os In searchProcedure.Get()
-            result = os("Manufacturer")
+        Dim bios As ManagementObject
+        Dim wmiQuery As New SelectQuery("Win32_BIOS")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
+        For Each bios In searchProcedure.Get()
+            result = bios("Manufacturer")
         Next
         Return result
     End Function
 
     Public Function GetBIOSName() As String
         Dim result As String = ""
-        Dim os As ManagementObject
-        Dim osProc As New SelectQuery("Win32_BIOS")
-        Dim searchProcedure As New ManagementObjectSearcher(osProc)
-        For Each os In searchProcedure.Get()
-            result = os("Name")
+        Dim bios As ManagementObject
+        Dim wmiQuery As New SelectQuery("Win32_BIOS")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
+        For Each bios In searchProcedure.Get()
+            result = bios("Name")
         Next
         Return result
     End Function
@@ -189,8 +189,8 @@ Public Class HardConf
     Public Function GetMaxNumberofProcess() As String
         Dim maxprocess As String = ""
         Dim os As ManagementObject
-        Dim osProc As New SelectQuery("Win32_OperatingSystem")
-        Dim searchProcedure As New ManagementObjectSearcher(osProc)
+        Dim wmiQuery As New SelectQuery("Win32_OperatingSystem")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each os In searchProcedure.Get()
             maxprocess = os("MaxNumberOfProcesses").ToString()
         Next
@@ -200,8 +200,8 @@ Public Class HardConf
     Public Function GetVideoCardDriverVersion() As String
         Dim value As String = ""
         Dim video As ManagementObject
-        Dim wmiProc As New SelectQuery("Win32_VideoController")
-        Dim searchProcedure As New ManagementObjectSearcher(wmiProc)
+        Dim wmiQuery As New SelectQuery("Win32_VideoController")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each video In searchProcedure.Get()
             ' DriverVersion can be null, and ToString on Nothing throws. The Catch turns that into
             ' "...".
@@ -217,8 +217,8 @@ Public Class HardConf
     Public Function GetVideoCardName() As String
         Dim value As String = ""
         Dim video As ManagementObject
-        Dim wmiProc As New SelectQuery("Win32_VideoController")
-        Dim searchProcedure As New ManagementObjectSearcher(wmiProc)
+        Dim wmiQuery As New SelectQuery("Win32_VideoController")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each video In searchProcedure.Get()
             value = video("Name").ToString()
         Next
@@ -228,8 +228,8 @@ Public Class HardConf
     Public Function GetHorizontalResolution() As String
         Dim value As String = ""
         Dim video As ManagementObject
-        Dim wmiProc As New SelectQuery("Win32_VideoController")
-        Dim searchProcedure As New ManagementObjectSearcher(wmiProc)
+        Dim wmiQuery As New SelectQuery("Win32_VideoController")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each video In searchProcedure.Get()
             value = video("CurrentHorizontalResolution").ToString()
         Next
@@ -239,8 +239,8 @@ Public Class HardConf
     Public Function GetVerticalResolution() As String
         Dim value As String = ""
         Dim video As ManagementObject
-        Dim wmiProc As New SelectQuery("Win32_VideoController")
-        Dim searchProcedure As New ManagementObjectSearcher(wmiProc)
+        Dim wmiQuery As New SelectQuery("Win32_VideoController")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each video In searchProcedure.Get()
             value = video("CurrentVerticalResolution").ToString()
         Next
@@ -250,8 +250,8 @@ Public Class HardConf
     Public Function GetVideoCardMemory() As String
         Dim value As String = ""
         Dim video As ManagementObject
-        Dim wmiProc As New SelectQuery("Win32_VideoController")
-        Dim searchProcedure As New ManagementObjectSearcher(wmiProc)
+        Dim wmiQuery As New SelectQuery("Win32_VideoController")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each video In searchProcedure.Get()
             ' A null MaxMemorySupported throws here. The caller in BGwk1_DoWork catches it and
             ' shows the localized fallback.
@@ -263,8 +263,8 @@ Public Class HardConf
     Public Function GetCPUClockSpeed() As Integer
         Dim maxclock As String = ""
         Dim proc As ManagementObject
-        Dim wmiProc As New SelectQuery("Win32_processor")
-        Dim searchProcedure As New ManagementObjectSearcher(wmiProc)
+        Dim wmiQuery As New SelectQuery("Win32_processor")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each proc In searchProcedure.Get()
             maxclock = proc("MaxClockSpeed").ToString()
         Next
@@ -275,8 +275,8 @@ Public Class HardConf
     Public Function GetProcessorCores() As Integer
         Dim numberOfCores As String = ""
         Dim proc As ManagementObject
-        Dim wmiProc As New SelectQuery("Win32_processor")
-        Dim searchProcedure As New ManagementObjectSearcher(wmiProc)
+        Dim wmiQuery As New SelectQuery("Win32_processor")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each proc In searchProcedure.Get()
             numberOfCores = proc("NumberOfCores").ToString()
         Next
@@ -286,8 +286,8 @@ Public Class HardConf
     Public Function GetProcessorName() As String
         Dim processorName As String = ""
         Dim proc As ManagementObject
-        Dim wmiProc As New SelectQuery("Win32_processor")
-        Dim searchProcedure As New ManagementObjectSearcher(wmiProc)
+        Dim wmiQuery As New SelectQuery("Win32_processor")
+        Dim searchProcedure As New ManagementObjectSearcher(wmiQuery)
         For Each proc In searchProcedure.Get()
             processorName = proc("Name").ToString()
         Next
