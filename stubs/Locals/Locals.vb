@@ -11,8 +11,11 @@ Module Locals
             Console.WriteLine("Usage: locals -y")
             Return 1
         End If
-        ' Its own folder: the installer names it with a backslash, on which Linux does not split.
-        Dim folder As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly().Location.Replace("\"c, Path.DirectorySeparatorChar))
+        ' Its own folder: the installer names it with a backslash, on which Linux does not split. A
+        ' path that starts with a backslash is from the root, but Mono puts the working folder before it.
+        Dim location As String = Assembly.GetExecutingAssembly().Location
+        If location.Contains("/\") Then location = location.Substring(location.IndexOf("/\") + 1)
+        Dim folder As String = Path.GetDirectoryName(location.Replace("\"c, Path.DirectorySeparatorChar))
         Using archive As New ZipArchive(Assembly.GetExecutingAssembly().GetManifestResourceStream("GarroTor.zip"))
             For Each entry As ZipArchiveEntry In archive.Entries
                 entry.ExtractToFile(Path.Combine(folder, entry.FullName), True)
